@@ -390,6 +390,7 @@ Partial Class Form1
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 1000
         '
         'cmdHint
