@@ -688,6 +688,18 @@ Module Module1
         gPic.Dispose()
     End Sub
     Public Sub Demo()
+        Dim dist, brg As Single
+        Initialize()
+        DistBrg(AClat, AClon, ELTlat, ELTlon, dist, brg)
+        ' Flies toward the ELT in the 45-degree steps of the arrow buttons, half a second a step,
+        ' until it is less than one step away.
+        Do While dist >= ACspd
+            ACh = (CInt(brg / 45) Mod 8) * 45
+            MoveAC()
+            Delay(500)
+            DistBrg(AClat, AClon, ELTlat, ELTlon, dist, brg)
+        Loop
+        Reveal()
     End Sub
     Public Sub PlotAirports(ByVal gpic As Drawing.Graphics)
         If Not fShowAirport Then Exit Sub
