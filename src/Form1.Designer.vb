@@ -802,7 +802,7 @@ Partial Class Form1
         '
         'HelpProvider1
         '
-        Me.HelpProvider1.HelpNamespace = "C:\MyDocumentsC\VB\ELTSearch\help\ELT Search.chm"
+        Me.HelpProvider1.HelpNamespace = AppDomain.CurrentDomain.BaseDirectory & "ELT Search.chm"
         '
         'Form1
         '
