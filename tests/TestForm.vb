@@ -29,13 +29,43 @@ Module TestForm
     End Function
 
     ''' <summary>
-    ''' Runs act, which opens a message box, closes the box from a timer, and returns its text.
+    ''' A new search (New Search) with known sites: the aircraft at 40 N 80 W, the ELT and the VOR
+    ''' where given, and the DF signal without its random factor.
     ''' </summary>
+    Function Scene(ByVal eLat As Single, ByVal eLon As Single, Optional ByVal vLat As Single = 41, Optional ByVal vLon As Single = 81) As Form1
+        Dim f = Game()
+        f.cmdStart.PerformClick()
+        fDFvaries = False
+        APlat = 40 : APlon = 80 : AClat = 40 : AClon = 80
+        ELTlat = eLat : ELTlon = eLon
+        VORlat = vLat : VORlon = vLon
+        DrawMap()
+        Return f
+    End Function
+
+    ''' <summary>Raises a control's Click as a mouse click does.</summary>
+    Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Hidden).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Types a key on the form.</summary>
+    Sub Press(ByVal key As Char)
+        GetType(Control).GetMethod("OnKeyPress", Hidden).Invoke(Form1.DefInstance, {New KeyPressEventArgs(key)})
+    End Sub
+
+    Public BoxTitle As String
+
+    ''' <summary>
+    ''' Runs act, which opens a message box, closes the box from a timer, and returns its text
+    ''' (its title goes to BoxTitle).
+    ''' </summary>
+
     Function BoxText(ByVal act As Action) As String
         Dim text As String = Nothing
         Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each box In Application.OpenForms.Cast(Of Form).Where(Function(b) b.GetType.Name = "MessageBoxForm").ToList
+                                   BoxTitle = box.Text
                                    text = box.GetType.GetField("msgbox_text", Hidden).GetValue(box)
                                    box.Close()
                                Next
