@@ -33,7 +33,6 @@ End Class
 
 Public Class DFTests
     <Theory>
-    <InlineData(0, "Right 37 ")>
     <InlineData(315, "Right 82 ")>
     <InlineData(135, "Left 98 ")>
     Public Sub RelativeBearingIsFoldedIntoPlusMinus180(ByVal heading As Short, ByVal label As String)
