@@ -247,7 +247,7 @@ Partial Class Form1
         Me.lblHeading.Name = "lblHeading"
         Me.lblHeading.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.HelpProvider1.SetShowHelp(Me.lblHeading, True)
-        Me.lblHeading.Size = New System.Drawing.Size(39, 18)
+        Me.lblHeading.Size = New System.Drawing.Size(39, 23)
         Me.lblHeading.TabIndex = 28
         Me.lblHeading.Text = "0"
         Me.lblHeading.TextAlign = System.Drawing.ContentAlignment.TopCenter

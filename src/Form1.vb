@@ -536,7 +536,7 @@ Friend Partial Class Form1
         ' is that much shorter than a degree of latitude. For example, at mLat 45 a 400-pixel-high
         ' map gives about 283 pixels of width. The limit is taken from Pic1's size in the previous
         ' layout.
-        frm.Size = New Size(w, h)
+        frm.Size = New Size(Math.Max(w, frm.MinimumSize.Width), Math.Max(h, frm.MinimumSize.Height))
 
 
         ' The right-hand panels stack top to bottom in this order: controls, DF, VOR, GPS. Each

@@ -11,5 +11,6 @@ Public Class StartTests
         Assert.Equal(0.0F, ACdist)
         Assert.Equal("0", f.lblACdist.Text)
         Assert.Equal(LL2String(AClat) & " N", f.lblLat.Text)
+        Assert.True(f.ClientRectangle.Contains(f.grpGPS.Bounds), $"GPS panel {f.grpGPS.Bounds} outside {f.ClientRectangle}")
     End Sub
 End Class
