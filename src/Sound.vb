@@ -9,7 +9,16 @@ Module Sound
         Try
             ' Loading first, so a missing or broken file fails here and not on another thread.
             player.Load()
-            If flags And 1 Then player.Play() Else player.PlaySync()
+            If flags And 1 Then
+                player.Play()
+                ' With no sound device, Mono's player never ends a sound: it keeps a pool thread
+                ' busy until it is stopped. So it is stopped once the sound is over: its data (all
+                ' but the 44-byte header) over its byte rate (at offset 28), and a little more.
+                Dim wav = IO.File.ReadAllBytes(fn)
+                Task.Delay(1000 * (wav.Length - 44) \ BitConverter.ToInt32(wav, 28) + 100).ContinueWith(Sub(t) player.Stop())
+            Else
+                player.PlaySync()
+            End If
             Return 1
         Catch
             Return 0
