@@ -82,7 +82,7 @@ Friend Partial Class Form1
         ' ************************************************
         Form1.DefInstance.lPopup.Hide()
 
-        If ShowBearing = True Then
+        If Not chkBearing.Checked Then
             lblBearing.Visible = False
             lblBearing.Text = ""
 
@@ -426,8 +426,8 @@ Friend Partial Class Form1
 
         End If
 
-        ' Shown once, if DFsig_start is still 0 after 25 seconds.
-        If DFsig_start = 0 And Not firsttime AndAlso l_DF > 25 Then
+        ' Shown once, if the ELT is still not heard (DFsig_togo 0) after 25 seconds.
+        If DFsig_togo = 0 And Not firsttime AndAlso l_DF > 25 Then
             stBoxText = " Move the aircraft around the map " & vbCrLf & _
             " until you get a signal on the DF Unit " & vbCrLf & _
             " Look for the black square to turn red "
@@ -446,7 +446,7 @@ Friend Partial Class Form1
             firsttime = True
         End If
 
-        If DFsig_start > 0 Then
+        If DFsig_togo > 0 Then
             If Not fSignal Then
                 If firstsignal = False Then
                     ' PopUpCount2 counts ticks without a signal. With a 1000 ms interval, the tip
@@ -490,6 +490,7 @@ Friend Partial Class Form1
 
             tSize = MeasuringGraphic.MeasureString(stBoxText, tFont)
             Dim stBoxWidth As Integer = CInt(tSize.Width)
+            tSize = MeasuringGraphic.MeasureString("A", tFont)
             Dim stBoxHeight As Integer = CInt(tSize.Height)
 
             Form1.DefInstance.lPopup.Height = stBoxHeight * 3 + 5
@@ -498,8 +499,9 @@ Friend Partial Class Form1
             Form1.DefInstance.lPopup.Show()
         End If
 
-        ' The measuring surface is made anew each tick, so it is released here.
+        ' The measuring surface and font are made anew each tick, so they are released here.
         MeasuringGraphic.Dispose()
+        tFont.Dispose()
 
     End Sub
 

@@ -11,7 +11,7 @@ Module Module1
     Public fSARhits As Boolean = True
     Public fELTicon As Boolean = True
     Public fShowAirport As Boolean = True
-    Public PScale As Short
+    Public PScale As Single
     Public fReveal As Boolean = False
     ''' <summary>
     ''' mLat is the north edge and mLon the west edge of the map window, in degrees, west positive.
@@ -21,6 +21,7 @@ Module Module1
     Public mMode As String
     Public vmode As String
     Public Lcount As Integer
+    Public LostSignal_flag As Boolean
     ''' <summary>
     ''' Pixel positions on Pic1, recomputed from lat/lon whenever the map is drawn.
     ''' </summary>
@@ -187,9 +188,9 @@ Module Module1
         End If
         If Math.Abs(DF_strength) > 0.1 Then
             Form1.DefInstance.Signal1.BackColor = Drawing.Color.Red
-            ' Both statements after Then are conditional. DFsig_start = 0 means not yet heard, so
+            ' Both statements after Then are conditional. DFsig_togo = 0 means not yet heard, so
             ' only the first hearing is recorded, with its track distance and range.
-            If DFsig_start = 0 Then DFsig_start = ACdist : DFsig_togo = DF_ELT_dist
+            If DFsig_togo = 0 Then DFsig_start = ACdist : DFsig_togo = DF_ELT_dist
             fSignal = True
         Else
             Form1.DefInstance.Signal1.BackColor = Drawing.Color.Black
@@ -205,10 +206,8 @@ Module Module1
             Form1.DefInstance.lblBearing.Text = DF_string
         End If
 
-        ' Static, so it keeps its value between calls. The ELT sound plays on each change from no
-        ' signal to signal, and Lcount counts each loss. Initialize resets Lcount but not this
-        ' flag.
-        Static LostSignal_flag As Boolean
+        ' LostSignal_flag keeps its value between calls. The ELT sound plays on each change from
+        ' no signal to signal, and Lcount counts each loss. Initialize resets both.
         If Not LostSignal_flag Then
             If fSignal Then
                 LostSignal_flag = True
@@ -221,6 +220,9 @@ Module Module1
             End If
         End If
 
+        w.Dispose()
+        w1.Dispose()
+        w2.Dispose()
         gPic.Dispose()
     End Sub
     Public Sub PlotScale(ByVal gpic1 As Drawing.Graphics, ByVal sPen As Drawing.Pen, ByVal sBrush As Drawing.Brush, ByVal sFont As Drawing.Font)
@@ -272,6 +274,7 @@ Module Module1
             gpic1.DrawLine(w, CSng((mLon - ilon) * xper), 0, CSng((mLon - ilon) * xper), pichgt)
             gpic1.DrawString(LL2String(ilon), sFont, gBrush, CSng((mLon - ilon) * xper), 0)
         Next
+        w.Dispose()
         gBrush.Dispose()
     End Sub
     Public Sub PlotSARhits(ByVal gpic As Drawing.Graphics)
@@ -502,6 +505,7 @@ Module Module1
         If DF_ELT > 180 Then istake = 3
         If DF_ELT > 270 Then istake = 4
         alpha_error = DF_ELT - ACh
+        If alpha_error < 0 Then alpha_error = alpha_error + 360
         'What is the VOR DME bearing, from our location
         DistBrg(VORlat, VORlon, ELTlat, ELTlon, alpha_dist, dBear)
 
@@ -648,6 +652,7 @@ Module Module1
         ACdist = 0
         Form1.DefInstance.lblACdist.Text = 0
         DFsig_start = 0
+        DFsig_togo = 0
         ' The window must be set before Locations, which places sites inside it. The start window
         ' is 42 to 38 N and 82 to 78 W.
         mLat = 42
@@ -660,6 +665,7 @@ Module Module1
         ACspd = 4
         Hint = 0
         Lcount = 0
+        LostSignal_flag = False
         Form1.DefInstance.Signal1.BackColor = Drawing.Color.Black
         fReveal = False
         Form1.DefInstance.cmdReveal.Enabled = True
@@ -685,6 +691,7 @@ Module Module1
         gPic.DrawLine(wPen, (2 * x) / 8, y, (2 * x) / 8, y / 2)
         gPic.DrawLine(wPen, (2 * x) / 4, y, (2 * x) / 4, y / 2)
         gPic.DrawLine(wPen, (6 * x) / 8, y, (6 * x) / 8, y / 2)
+        wPen.Dispose()
         gPic.Dispose()
     End Sub
     Public Sub Demo()

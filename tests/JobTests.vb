@@ -66,6 +66,11 @@ Public Class JobTests
         Click(f.chkBearing)
         Assert.True(f.lblBearing.Visible)
         Assert.Equal("Right 37 / 37.7 nm", f.lblBearing.Text)
+        Click(f.chkBearing)
+        Assert.False(f.lblBearing.Visible)
+        Click(f.chkBearing)
+        Assert.True(f.lblBearing.Visible)
+        Assert.Equal("Right 37 / 37.7 nm", f.lblBearing.Text)
         Assert.Contains("if you hadn't needed to use Show Bearing", BoxText(AddressOf Results))
     End Sub
 

@@ -30,7 +30,8 @@ Module TestForm
 
     ''' <summary>
     ''' A new search (New Search) with known sites: the aircraft at 40 N 80 W, the ELT and the VOR
-    ''' where given, and the DF signal without its random factor.
+    ''' where given, and the DF signal without its random factor. The ELT counts as not yet heard,
+    ''' whatever the random sites of New Search gave.
     ''' </summary>
     Function Scene(ByVal eLat As Single, ByVal eLon As Single, Optional ByVal vLat As Single = 41, Optional ByVal vLon As Single = 81) As Form1
         Dim f = Game()
@@ -39,6 +40,7 @@ Module TestForm
         APlat = 40 : APlon = 80 : AClat = 40 : AClon = 80
         ELTlat = eLat : ELTlon = eLon
         VORlat = vLat : VORlon = vLon
+        DFsig_togo = 0
         DrawMap()
         Return f
     End Function

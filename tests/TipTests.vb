@@ -1,6 +1,7 @@
 Public Class TipTests
     <Fact> Public Sub FirstTipShowsOnceTenSecondsPassWithoutFlying()
-        Dim f = Game(fresh:=True)
+        ' The ELT is out of hearing, so no signal tip comes first.
+        Dim f = Scene(38.5, 78.5)
         Delay(9000)
         Assert.False(f.lPopup.Visible)
         Delay(5000)
