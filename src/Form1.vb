@@ -132,7 +132,7 @@ Friend Partial Class Form1
 
         Dim dist2aircraft As Single
         Dim dist2vor As Single
-        Dim brg2aircraft As Single
+        Dim bearingToElt As Single
 
         Dim radialIt As Single
 
@@ -141,11 +141,7 @@ Friend Partial Class Form1
         ' hint is shown.
         Call DistBrg(VORlat, VORlon, ELTlat, ELTlon, dist2vor, radialIt)
 
-        Call DistBrg(AClat, AClon, ELTlat, ELTlon, dist2aircraft, brg2aircraft)
-
-        Dim bearingToElt As Single
-
-        bearingToElt = brg2aircraft
+        Call DistBrg(AClat, AClon, ELTlat, ELTlon, dist2aircraft, bearingToElt)
 
         If Hint = 1 Then
             s = "The ELT is " & Format(dist2vor, "##0.0") & " nm from the VOR" & vbCrLf & vbCrLf & _

@@ -73,7 +73,7 @@ Module Module1
     ''' up is 0 and straight right is 90. Distance is in pixels divided by dscale.
     ''' </summary>
     Public Sub DA(ByRef a1 As Short, ByRef b1 As Short, ByRef a2 As Short, ByRef b2 As Short, ByRef dscale As Short, ByRef dist As Single, ByRef brg As Single)
-        Dim a, b, c, d As Single
+        Dim a, b, c As Single
         Dim X As Single
         a = a1
         b = b1
@@ -102,7 +102,6 @@ Module Module1
     Public Sub DistBrg(ByRef Lat1 As Single, ByRef Lon1 As Single, ByRef Lat2 As Single, ByRef Lon2 As Single, ByRef dist As Single, ByRef brg As Single)
         Dim a, b, c, d, e As Single
         Dim h, g, f, j As Single
-        Dim i, k, m As Single
         a = Lat1 / 57.2957795
         b = Lon1 / 57.2957795
         c = Lat2 / 57.2957795
@@ -119,15 +118,12 @@ Module Module1
             j = f / g
             ' 2 * Atan(1) is pi/2, so this expression equals acos(j), where j is the cosine of the
             ' course.
-            i = Math.Atan(-j / Math.Sqrt(-j * j + 1)) + 2 * Math.Atan(1)
-            e = i
+            e = Math.Atan(-j / Math.Sqrt(-j * j + 1)) + 2 * Math.Atan(1)
         Else
             f = Math.Sin(c) - Math.Sin(a) * Math.Cos(h)
             g = Math.Cos(a) * Math.Sin(h)
             j = f / g
-            k = (-1 * j * j + 1)
-            m = 2 * Math.Atan(1) * 4 - (Math.Atan(-j / Math.Sqrt(-j * j + 1)) + 2 * Math.Atan(1))
-            e = m
+            e = 2 * Math.Atan(1) * 4 - (Math.Atan(-j / Math.Sqrt(-j * j + 1)) + 2 * Math.Atan(1))
         End If
         brg = e * 57.2957795
     End Sub
@@ -175,7 +171,6 @@ Module Module1
         End If
 
         If Form1.DefInstance.rbSignal.Checked Then
-            Dim rc As Rectangle
             Dim r_height As Integer
             r_height = Form1.DefInstance.PicDf.ClientRectangle.Height / 2 - 1
             gPic.DrawLine(w2, 0, 0, Form1.DefInstance.PicDf. _
@@ -241,7 +236,7 @@ Module Module1
         Dim gBrush As Drawing.SolidBrush
         gBrush = New Drawing.SolidBrush(Drawing.Color.Gray)
         Dim w As Drawing.Pen
-        Dim tHint, picwid, pichgt, y1, y2, dLat, dLon, ilat, ilon As Single
+        Dim tHint, picwid, pichgt, dLat, dLon, ilat, ilon As Single
         picwid = Form1.DefInstance.Pic1.Width
         pichgt = Form1.DefInstance.Pic1.Height
         Dim xper = picwid / mWid
@@ -279,7 +274,7 @@ Module Module1
     End Sub
     Public Sub PlotSARhits(ByVal gpic As Drawing.Graphics)
 
-        Dim istop, i, x, y, s As Integer
+        Dim istop, i, x, y As Integer
         Dim w As Drawing.Pen
         If Not fSARhits Then Exit Sub
         w = New Drawing.Pen(Drawing.Color.Orange)
@@ -490,11 +485,10 @@ Module Module1
     End Sub
     Public Sub Results()
         Dim r As Object
-        Dim sBear As String
-        Dim MAC_Bearing, MAC_Distance, DF_ELT, alpha_error, alpha_dist, DF_ELT_dist As Single
-        Dim Avgerror, dBear, ELT_A_dist As Single
-        Dim stake_dist, stake_brg, hits, rating As Single
-        Dim APdist, APbrg As Single
+        Dim DF_ELT, alpha_error, alpha_dist, DF_ELT_dist As Single
+        Dim dBear, ELT_A_dist As Single
+        Dim stake_dist, rating As Single
+        Dim APbrg As Single
         Dim istake As Short
 
         'What is the ELT bearing, relative to our location
@@ -581,13 +575,10 @@ Module Module1
     Public Sub PlotVOR(ByVal gpic1 As Drawing.Graphics, ByVal blkpen As Drawing.Pen, ByVal blupen As Drawing.Pen, ByVal drawBrush As Drawing.Brush, ByVal ft1 As Drawing.Font)
         If Not fVOR Then Exit Sub
         Dim redPen As Drawing.Pen
-        Dim ydw As Single
         Dim dw As Integer
         Dim i As Object
         Dim j, x, x2, y As Single
         Dim xo, yo, xi, yi As Single
-        Dim VOR_Distance As Single
-        Dim VOR_dist As Single
         Dim VORsize As SizeF
         Dim VORw, VORh As Integer
         redPen = New Drawing.Pen(Drawing.Color.DarkBlue)
@@ -644,7 +635,6 @@ Module Module1
         redPen.Dispose()
     End Sub
     Public Sub Initialize()
-        Dim i As Short
         Form1.DefInstance.cmdStart.Tag = "N"
         Form1.DefInstance.lPopup.Hide()
         Form1.DefInstance.chkBearing.CheckState = System.Windows.Forms.CheckState.Unchecked
