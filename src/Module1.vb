@@ -262,12 +262,12 @@ Module Module1
         w.DashStyle = Drawing.Drawing2D.DashStyle.Dash
         ' Lines run south from the top edge, across the window height.
         For ilat = dLat To (dLat - mHgt) Step -tHint
-            gpic1.DrawLine(w, 0, CSng((mLat - ilat) * yper), picwid, CSng((mLat - ilat) * yper))
-            gpic1.DrawString(LL2String(ilat), sFont, gBrush, 0, CSng(((mLat - ilat) * yper) - 12))
+            gpic1.DrawLine(w, 0, (mLat - ilat) * yper, picwid, (mLat - ilat) * yper)
+            gpic1.DrawString(LL2String(ilat), sFont, gBrush, 0, ((mLat - ilat) * yper) - 12)
         Next
         For ilon = dLon To (dLon - mWid) Step -tHint
-            gpic1.DrawLine(w, CSng((mLon - ilon) * xper), 0, CSng((mLon - ilon) * xper), pichgt)
-            gpic1.DrawString(LL2String(ilon), sFont, gBrush, CSng((mLon - ilon) * xper), 0)
+            gpic1.DrawLine(w, (mLon - ilon) * xper, 0, (mLon - ilon) * xper, pichgt)
+            gpic1.DrawString(LL2String(ilon), sFont, gBrush, (mLon - ilon) * xper, 0)
         Next
         w.Dispose()
         gBrush.Dispose()
@@ -411,7 +411,7 @@ Module Module1
         gPic1.Dispose()
     End Sub
     Public Sub PlayElt()
-        Dim rc As Object
+        Dim rc As Integer
         Dim fn As String
         rc = 1
         ' The sound file is looked up in the program's own folder.
@@ -484,7 +484,7 @@ Module Module1
         End If
     End Sub
     Public Sub Results()
-        Dim r As Object
+        Dim r As String
         Dim DF_ELT, alpha_error, alpha_dist, DF_ELT_dist As Single
         Dim dBear, ELT_A_dist As Single
         Dim stake_dist, rating As Single
@@ -576,7 +576,7 @@ Module Module1
         If Not fVOR Then Exit Sub
         Dim redPen As Drawing.Pen
         Dim dw As Integer
-        Dim i As Object
+        Dim i As Double
         Dim j, x, x2, y As Single
         Dim xo, yo, xi, yi As Single
         Dim VORsize As SizeF
@@ -605,7 +605,7 @@ Module Module1
         'draw outer circle
         gpic1.DrawEllipse(blupen, xo, yo, xi, yi)
         'draw deg markings between circles
-        For i = &H0 To 2 * Math.PI Step Math.PI / 6
+        For i = 0 To 2 * Math.PI Step Math.PI / 6
             x = VORx + 0.95 * PScaleOuter * Math.Sin(i)
             y = VORy + 0.95 * PScaleOuter * Math.Cos(i)
             x2 = VORx + 1.05 * PScaleOuter * Math.Sin(i)
