@@ -116,14 +116,13 @@ Module Module1
             f = Math.Sin(c) - Math.Sin(a) * Math.Cos(h)
             g = Math.Cos(a) * Math.Sin(h)
             j = f / g
-            ' 2 * Atan(1) is pi/2, so this expression equals acos(j), where j is the cosine of the
-            ' course.
-            e = Math.Atan(-j / Math.Sqrt(-j * j + 1)) + 2 * Math.Atan(1)
+            ' This expression equals acos(j), where j is the cosine of the course.
+            e = Math.Atan(-j / Math.Sqrt(-j * j + 1)) + Math.PI / 2
         Else
             f = Math.Sin(c) - Math.Sin(a) * Math.Cos(h)
             g = Math.Cos(a) * Math.Sin(h)
             j = f / g
-            e = 2 * Math.Atan(1) * 4 - (Math.Atan(-j / Math.Sqrt(-j * j + 1)) + 2 * Math.Atan(1))
+            e = 2 * Math.PI - (Math.Atan(-j / Math.Sqrt(-j * j + 1)) + Math.PI / 2)
         End If
         brg = e * 57.2957795
     End Sub
