@@ -718,8 +718,8 @@ Module Module1
         r = Int(dDeg) & Chr(186) & " " & Format(Int(((dDeg) - Int(dDeg)) * 60), "00") & "'"
         Return r
     End Function
-    Public Function ZoomOut()
-        If mHgt >= 18 Then Exit Function
+    Public Sub ZoomOut()
+        If mHgt >= 18 Then Exit Sub
         ' Keeps the centre: mLat 42, mHgt 4, centre 40 becomes mLat 44, mHgt 8, still centred on
         ' 40. Zooming stops once the height reaches 18 or more, so from 4 it can reach 32.
         mLat = mLat + (mHgt / 2)
@@ -727,16 +727,15 @@ Module Module1
         mHgt = mHgt * 2
         mWid = mWid * 2
         If mHgt Then PScale = Form1.DefInstance.Pic1.Height / (mHgt * 60)
-    End Function
-    Public Function ZoomIn()
+    End Sub
+    Public Sub ZoomIn()
         ' Halves the window down to a 0.5-degree height and centres it on the aircraft.
-        If mHgt <= 0.5 Then Exit Function
+        If mHgt <= 0.5 Then Exit Sub
         mHgt = mHgt / 2
         mWid = mWid / 2
         mLat = AClat + mHgt / 2
         mLon = AClon + mWid / 2
         If mHgt Then PScale = Form1.DefInstance.Pic1.Height / (mHgt * 60)
-        Exit Function
-    End Function
+    End Sub
 
 End Module
