@@ -235,7 +235,7 @@ Module Module1
         Dim gBrush As Drawing.SolidBrush
         gBrush = New Drawing.SolidBrush(Drawing.Color.Gray)
         Dim w As Drawing.Pen
-        Dim tHint, picwid, pichgt, dLat, dLon, ilat, ilon As Single
+        Dim gridStep, picwid, pichgt, dLat, dLon, ilat, ilon As Single
         picwid = Form1.DefInstance.Pic1.Width
         pichgt = Form1.DefInstance.Pic1.Height
         Dim xper = picwid / mWid
@@ -243,28 +243,28 @@ Module Module1
         ' Grid spacing is 0.5 degrees under a height of 1, 1 degree up to 8, and 5 degrees beyond.
         ' In the widest case, lines start at the nearest 10 plus 5 below mLat's tens.
         If mHgt < 1 Then
-            tHint = 0.5
+            gridStep = 0.5
             dLat = Int(mLat)
             dLon = Int(mLon)
         End If
         If mHgt >= 1 Then
-            tHint = 1
+            gridStep = 1
             dLat = Int(mLat)
             dLon = Int(mLon)
         End If
         If mHgt > 8 Then
-            tHint = 5
+            gridStep = 5
             dLat = 10 * Int(mLat / 10) + 5
             dLon = 10 * Int(mLon / 10) + 5
         End If
         w = New Drawing.Pen(Drawing.Color.LightGray)
         w.DashStyle = Drawing.Drawing2D.DashStyle.Dash
         ' Lines run south from the top edge, across the window height.
-        For ilat = dLat To (dLat - mHgt) Step -tHint
+        For ilat = dLat To (dLat - mHgt) Step -gridStep
             gpic1.DrawLine(w, 0, (mLat - ilat) * yper, picwid, (mLat - ilat) * yper)
             gpic1.DrawString(LL2String(ilat), sFont, gBrush, 0, ((mLat - ilat) * yper) - 12)
         Next
-        For ilon = dLon To (dLon - mWid) Step -tHint
+        For ilon = dLon To (dLon - mWid) Step -gridStep
             gpic1.DrawLine(w, (mLon - ilon) * xper, 0, (mLon - ilon) * xper, pichgt)
             gpic1.DrawString(LL2String(ilon), sFont, gBrush, (mLon - ilon) * xper, 0)
         Next
@@ -410,12 +410,12 @@ Module Module1
         gPic1.Dispose()
     End Sub
     Public Sub PlayElt()
-        Dim rc As Integer
+        Dim flags As Integer
         Dim fn As String
-        rc = 1
+        flags = 1
         ' The sound file is looked up in the program's own folder.
         fn = AppDomain.CurrentDomain.BaseDirectory & "elt.wav"
-        Sound.PlaySound(fn, 0, rc)
+        Sound.PlaySound(fn, 0, flags)
     End Sub
     Public Sub PlotAC(ByVal gpic1 As Drawing.Graphics, abrush As Drawing.Brush, aPen As Drawing.Pen)
         ''' put up aircraft symbol and heading text
@@ -484,33 +484,33 @@ Module Module1
     End Sub
     Public Sub Results()
         Dim r As String
-        Dim DF_ELT, alpha_error, alpha_dist, DF_ELT_dist As Single
+        Dim DF_ELT, alpha_error, VOR_dist, DF_ELT_dist As Single
         Dim dBear, ELT_A_dist As Single
         Dim stake_dist, rating As Single
         Dim APbrg As Single
-        Dim istake As Short
+        Dim iQuadrant As Short
 
         'What is the ELT bearing, relative to our location
         DistBrg(AClat, AClon, ELTlat, ELTlon, DF_ELT_dist, DF_ELT)
         'what is angular difference of where we were pointed
-        If DF_ELT > 0 Then istake = 1
-        If DF_ELT > 90 Then istake = 2
-        If DF_ELT > 180 Then istake = 3
-        If DF_ELT > 270 Then istake = 4
+        If DF_ELT > 0 Then iQuadrant = 1
+        If DF_ELT > 90 Then iQuadrant = 2
+        If DF_ELT > 180 Then iQuadrant = 3
+        If DF_ELT > 270 Then iQuadrant = 4
         alpha_error = DF_ELT - ACh
         If alpha_error < 0 Then alpha_error = alpha_error + 360
         'What is the VOR DME bearing, from our location
-        DistBrg(VORlat, VORlon, ELTlat, ELTlon, alpha_dist, dBear)
+        DistBrg(VORlat, VORlon, ELTlat, ELTlon, VOR_dist, dBear)
 
         r = "You flew " & Format(ACdist, "##0") & " miles looking for the ELT."
         If DF_ELT_dist <> 0 Then
             r = r & vbCrLf & "It is on a bearing of " & Format(alpha_error, "###")
-            r = r & " degrees" & vbCrLf & "and " & Format(DF_ELT_dist, "##0.0") & " nm , " & Quadrant(istake) & " of your location."
+            r = r & " degrees" & vbCrLf & "and " & Format(DF_ELT_dist, "##0.0") & " nm , " & Quadrant(iQuadrant) & " of your location."
         Else
             r = r & vbCrLf & "You are right over the ELT!!"
         End If
         r = r & vbCrLf
-        r = r & vbCrLf & "It is " & Format(alpha_dist, "##0.#") & " nm out on the "
+        r = r & vbCrLf & "It is " & Format(VOR_dist, "##0.#") & " nm out on the "
         r = r & Format(dBear, "###") & " degree radial of the VOR."
         r = r & vbCrLf
         DistBrg(APlat, APlon, ELTlat, ELTlon, ELT_A_dist, APbrg)
@@ -573,24 +573,24 @@ Module Module1
     End Sub
     Public Sub PlotVOR(ByVal gpic1 As Drawing.Graphics, ByVal blkpen As Drawing.Pen, ByVal blupen As Drawing.Pen, ByVal drawBrush As Drawing.Brush, ByVal ft1 As Drawing.Font)
         If Not fVOR Then Exit Sub
-        Dim redPen As Drawing.Pen
+        Dim vorPen As Drawing.Pen
         Dim dw As Integer
         Dim i As Double
-        Dim j, x, x2, y As Single
+        Dim x, y, x2, y2 As Single
         Dim xo, yo, xi, yi As Single
         Dim VORsize As SizeF
         Dim VORw, VORh As Integer
-        redPen = New Drawing.Pen(Drawing.Color.DarkBlue)
+        vorPen = New Drawing.Pen(Drawing.Color.DarkBlue)
         VORsize = New System.Drawing.SizeF
         dw = 4
         With gpic1
-            .DrawRectangle(redPen, VORx - dw, VORy - dw, dw * 2, dw * 2)
-            .DrawLine(redPen, VORx - dw, VORy, VORx - 2, VORy - dw)
-            .DrawLine(redPen, VORx - dw, VORy, VORx - 2, VORy - dw)
-            .DrawLine(redPen, VORx + dw, VORy, VORx + 2, VORy - dw)
-            .DrawLine(redPen, VORx + dw, VORy, VORx + 2, VORy + dw)
-            .DrawLine(redPen, VORx - dw, VORy, VORx - 2, VORy + dw)
-            .DrawEllipse(redPen, VORx - 1, VORy - 1, 2, 2)
+            .DrawRectangle(vorPen, VORx - dw, VORy - dw, dw * 2, dw * 2)
+            .DrawLine(vorPen, VORx - dw, VORy, VORx - 2, VORy - dw)
+            .DrawLine(vorPen, VORx - dw, VORy, VORx - 2, VORy - dw)
+            .DrawLine(vorPen, VORx + dw, VORy, VORx + 2, VORy - dw)
+            .DrawLine(vorPen, VORx + dw, VORy, VORx + 2, VORy + dw)
+            .DrawLine(vorPen, VORx - dw, VORy, VORx - 2, VORy + dw)
+            .DrawEllipse(vorPen, VORx - 1, VORy - 1, 2, 2)
         End With
         Dim PScaleOuter As Integer
         Dim PScaleInner As Integer
@@ -608,8 +608,8 @@ Module Module1
             x = VORx + 0.95 * PScaleOuter * Math.Sin(i)
             y = VORy + 0.95 * PScaleOuter * Math.Cos(i)
             x2 = VORx + 1.05 * PScaleOuter * Math.Sin(i)
-            j = VORy + 1.05 * PScaleOuter * Math.Cos(i)
-            gpic1.DrawLine(blupen, x, y, x2, j)
+            y2 = VORy + 1.05 * PScaleOuter * Math.Cos(i)
+            gpic1.DrawLine(blupen, x, y, x2, y2)
         Next
         'Show deg labels outside the inner circle
         If mHgt < 8 Then
@@ -631,7 +631,7 @@ Module Module1
             VORh = VORsize.Height
             gpic1.DrawString("180", ft1, drawBrush, VORx - VORw / 2, VORy + 1.05 * PScaleOuter)
         End If
-        redPen.Dispose()
+        vorPen.Dispose()
     End Sub
     Public Sub Initialize()
         Form1.DefInstance.cmdStart.Tag = "N"
