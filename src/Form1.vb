@@ -6,13 +6,12 @@ Friend Partial Class Form1
     Private l_PicWidth As Short
     Private l_PicHeight As Short
     Private l_Start As Integer
-    Private l_DF As Short
-    Private firsttime As Boolean
+    Private l_Elapsed As Short
     Private firstsignal As Boolean
-    Private PopUpCount2 As Short
+    Private NoSignalTicks As Short
     Private fResizing As Boolean
     Private firstTimeAC As Boolean
-    Private firsttimedf As Boolean
+    Private firstTimeDF As Boolean
     Private m_Didhint As Boolean
 
     Shared m_vb6FormDefInstance As Form1
@@ -372,11 +371,10 @@ Friend Partial Class Form1
             DefInstance.cmdStart.Tag = ""
             l_Start = 0
 
-            firsttime = False
-            PopUpCount2 = 0
+            NoSignalTicks = 0
             firstsignal = False
             firstTimeAC = False
-            firsttimedf = False
+            firstTimeDF = False
             m_Didhint = False
 
             ' The map's client size is saved once per search. Later size changes do not update it
@@ -392,11 +390,11 @@ Friend Partial Class Form1
         ' Elapsed seconds since the search began are scaled by the timer interval. With Interval
         ' 1000 this is plain seconds. For example, a start of 100 and a Timer() of 112 give 12 /
         ' 1000 * 1000 = 12.
-        l_DF = (Timer() - l_Start) / Timer1.Interval * 1000
+        l_Elapsed = (Timer() - l_Start) / Timer1.Interval * 1000
 
         ' Option Strict Off makes this a numeric compare of the label text. The tip fires once, if
         ' nothing has been flown after 10 seconds.
-        If lblACdist.Text = 0 And l_DF > 10 AndAlso Not firstTimeAC Then
+        If lblACdist.Text = 0 And l_Elapsed > 10 AndAlso Not firstTimeAC Then
             stBoxText = " Click the three arrows at the right " & vbCrLf & _
             " to move the aircraft on the map "
 
@@ -423,7 +421,7 @@ Friend Partial Class Form1
         End If
 
         ' Shown once, if the ELT is still not heard (DFsig_togo 0) after 25 seconds.
-        If DFsig_togo = 0 And Not firsttime AndAlso l_DF > 25 Then
+        If DFsig_togo = 0 And Not firstTimeDF AndAlso l_Elapsed > 25 Then
             stBoxText = " Move the aircraft around the map " & vbCrLf & _
             " until you get a signal on the DF Unit " & vbCrLf & _
             " Look for the black square to turn red "
@@ -439,15 +437,15 @@ Friend Partial Class Form1
             Form1.DefInstance.lPopup.Width = stBoxWidth + 5
             Form1.DefInstance.lPopup.Left = Form1.DefInstance.frmDF.Left - stBoxWidth - 20
             Form1.DefInstance.lPopup.Show()
-            firsttime = True
+            firstTimeDF = True
         End If
 
         If DFsig_togo > 0 Then
             If Not fSignal Then
                 If firstsignal = False Then
-                    ' PopUpCount2 counts ticks without a signal. With a 1000 ms interval, the tip
+                    ' NoSignalTicks counts ticks without a signal. With a 1000 ms interval, the tip
                     ' appears after about 11 seconds and then never again this search.
-                    If PopUpCount2 > 10 Then
+                    If NoSignalTicks > 10 Then
                         stBoxText = " Try moving the aircraft to where you last heard the signal " & _
                         vbCrLf & " Look for the signal indcator square to turn red in the DF Unit"
                         Form1.DefInstance.lPopup.Text = stBoxText
@@ -464,7 +462,7 @@ Friend Partial Class Form1
                         Form1.DefInstance.lPopup.Show()
                         firstsignal = True
                     Else
-                        PopUpCount2 = PopUpCount2 + 1
+                        NoSignalTicks = NoSignalTicks + 1
 
                     End If
 
