@@ -62,7 +62,7 @@ Partial Class Form1
         Me.mnuReveal = New System.Windows.Forms.MenuItem
         Me.mnuSeparator = New System.Windows.Forms.MenuItem
         Me.mnuExit = New System.Windows.Forms.MenuItem
-        Me.MenuItem2 = New System.Windows.Forms.MenuItem
+        Me.mnuView = New System.Windows.Forms.MenuItem
         Me.mnuZoomIn = New System.Windows.Forms.MenuItem
         Me.mnuZoomOut = New System.Windows.Forms.MenuItem
         Me.mnuShowGrid = New System.Windows.Forms.MenuItem
@@ -697,7 +697,7 @@ Partial Class Form1
         '
         'MainMenu1
         '
-        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuGame, Me.MenuItem2, Me.mnuHelp})
+        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuGame, Me.mnuView, Me.mnuHelp})
         '
         'mnuGame
         '
@@ -730,11 +730,11 @@ Partial Class Form1
         Me.mnuExit.Index = 4
         Me.mnuExit.Text = "&Exit"
         '
-        'MenuItem2
+        'mnuView
         '
-        Me.MenuItem2.Index = 1
-        Me.MenuItem2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuZoomIn, Me.mnuZoomOut, Me.mnuShowGrid, Me.mnuShowSarsat, Me.mnuELTicon, Me.mnuShowAirport})
-        Me.MenuItem2.Text = "View"
+        Me.mnuView.Index = 1
+        Me.mnuView.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuZoomIn, Me.mnuZoomOut, Me.mnuShowGrid, Me.mnuShowSarsat, Me.mnuELTicon, Me.mnuShowAirport})
+        Me.mnuView.Text = "View"
         '
         'mnuZoomIn
         '
@@ -896,7 +896,7 @@ Partial Class Form1
     Public WithEvents Label8 As System.Windows.Forms.Label
     Public WithEvents grpGPS As System.Windows.Forms.GroupBox
     Public WithEvents lblACdist As System.Windows.Forms.Label
-    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuView As System.Windows.Forms.MenuItem
     Friend WithEvents mnuZoomIn As System.Windows.Forms.MenuItem
     Friend WithEvents mnuZoomOut As System.Windows.Forms.MenuItem
     Friend WithEvents mnuShowGrid As System.Windows.Forms.MenuItem

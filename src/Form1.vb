@@ -678,22 +678,22 @@ Friend Partial Class Form1
         DrawMap()
     End Sub
 
-    Private Sub btnZoomOut_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomOut.Click
+    Private Sub btnZoomOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomOut.Click
         ZoomOut()
         DrawMap()
     End Sub
 
-    Private Sub btnZoomIn_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomIn.Click
+    Private Sub btnZoomIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomIn.Click
         ZoomIn()
         DrawMap()
     End Sub
 
-    Private Sub rbDF_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbDF.CheckedChanged
+    Private Sub rbDF_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbDF.CheckedChanged
         Form1.DefInstance.lPopup.Hide()
         DF()
     End Sub
 
-    Private Sub rbSignal_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbSignal.CheckedChanged
+    Private Sub rbSignal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbSignal.CheckedChanged
         Form1.DefInstance.lPopup.Hide()
         DF()
 
