@@ -128,7 +128,6 @@ Module Module1
     End Sub
     Public Sub DF()
         Dim w As Drawing.Pen
-        Dim w1 As Drawing.Pen
         Dim w2 As Drawing.Pen
         Dim DF_string As String
         Dim DF_ELT, DF_ELT_dist, DF_error, DF_Pointer, DF_strength As Single
@@ -136,7 +135,6 @@ Module Module1
         Dim gPic As Drawing.Graphics
         gPic = Form1.DefInstance.PicDf.CreateGraphics()
         w = New Drawing.Pen(Drawing.Color.Red)
-        w1 = New Drawing.Pen(Drawing.Color.Black)
         w2 = New Drawing.Pen(Drawing.Color.Blue)
         Dim r As Single
         If fDFvaries Then
@@ -215,7 +213,6 @@ Module Module1
         End If
 
         w.Dispose()
-        w1.Dispose()
         w2.Dispose()
         gPic.Dispose()
     End Sub
@@ -581,7 +578,6 @@ Module Module1
         Dim VORsize As SizeF
         Dim VORw, VORh As Integer
         vorPen = New Drawing.Pen(Drawing.Color.DarkBlue)
-        VORsize = New System.Drawing.SizeF
         dw = 4
         With gpic1
             .DrawRectangle(vorPen, VORx - dw, VORy - dw, dw * 2, dw * 2)
@@ -593,10 +589,8 @@ Module Module1
             .DrawEllipse(vorPen, VORx - 1, VORy - 1, 2, 2)
         End With
         Dim PScaleOuter As Integer
-        Dim PScaleInner As Integer
         ' The rose radius is 10 nm, in pixels.
         PScaleOuter = Int(PScale * 10)
-        PScaleInner = Int(PScale * 9)
         xo = VORx - PScaleOuter
         yo = VORy - PScaleOuter
         xi = 2 * PScaleOuter
