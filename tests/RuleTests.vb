@@ -1,6 +1,6 @@
 Imports System.Drawing
 
-''' <summary>The rules that the jobs rest on: navigation, the DF unit, the map and the results.</summary>
+''' <summary>The rules that the features rest on: navigation, the DF unit, the map and the results.</summary>
 Public Class NavigationTests
     <Fact> Public Sub DistBrgGivesNauticalMilesAndTheCourseEastAndWest()
         Dim dist, brg As Single

@@ -1,7 +1,7 @@
 Imports System.Drawing
 
-''' <summary>One test for each job of the game, through the form's buttons, menus and keys.</summary>
-Public Class JobTests
+''' <summary>One test for each feature of the game, through the form's buttons, menus and keys.</summary>
+Public Class FeatureTests
     <Fact> Public Sub NewSearchKeyStartsAgain()
         Dim f = Scene(40.5, 79.5)
         Click(f.cmdUp)
