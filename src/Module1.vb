@@ -42,12 +42,12 @@ Module Module1
     ''' DoEvents keeps the form responsive during the wait.
     ''' </summary>
     Public Sub Delay(ByRef T As Double)
-        Dim i As Double
+        Dim start As Double
         T = T / 1000
-        i = Timer
+        start = Timer
         Do
             Call System.Windows.Forms.Application.DoEvents()
-        Loop Until Timer > i + T
+        Loop Until Timer > start + T
     End Sub
     Public Sub MoveAC()
         Form1.DefInstance.lPopup.Hide()
@@ -458,22 +458,22 @@ Module Module1
     End Sub
     Public Sub PlotELT(ByVal gpic1 As Drawing.Graphics, ByVal blkpen As Drawing.Pen, ByVal redpen As Drawing.Pen)
         Dim x, y As Single
-        Dim s As Single
-        Dim Xd, Yd, ELT_x, ELT_y As Single
+        Dim ringHeight As Single
+        Dim Xd, Yd, crossSize, ringWidth As Single
         Xd = ELTx
         Yd = ELTy
-        ELT_x = Form1.DefInstance.Pic1.ClientRectangle.Height * 0.03
-        ELT_y = ELT_x * 0.5
-        s = ELT_x * 0.5
-        gpic1.DrawLine(blkpen, Xd + ELT_x, Yd, Xd - ELT_x, Yd)
-        gpic1.DrawLine(blkpen, Xd, Yd + ELT_x, Xd, Yd - ELT_x)
-        gpic1.DrawEllipse(redpen, Xd - ELT_y / 2, Yd - s / 2, ELT_y, s)
+        crossSize = Form1.DefInstance.Pic1.ClientRectangle.Height * 0.03
+        ringWidth = crossSize * 0.5
+        ringHeight = crossSize * 0.5
+        gpic1.DrawLine(blkpen, Xd + crossSize, Yd, Xd - crossSize, Yd)
+        gpic1.DrawLine(blkpen, Xd, Yd + crossSize, Xd, Yd - crossSize)
+        gpic1.DrawEllipse(redpen, Xd - ringWidth / 2, Yd - ringHeight / 2, ringWidth, ringHeight)
         ' handle the ELT icon
         If fELTicon Then
             ' The icon sits 32 px plus the cross size from the ELT, toward the map centre, so it
             ' stays on the picture.
-            x = Xd + (32 + ELT_x) * Math.Sign((Form1.DefInstance.Pic1.ClientRectangle.Width / 2) - Xd)
-            y = Yd + (32 + ELT_x) * Math.Sign((Form1.DefInstance.Pic1.ClientRectangle.Height / 2) - Yd)
+            x = Xd + (32 + crossSize) * Math.Sign((Form1.DefInstance.Pic1.ClientRectangle.Width / 2) - Xd)
+            y = Yd + (32 + crossSize) * Math.Sign((Form1.DefInstance.Pic1.ClientRectangle.Height / 2) - Yd)
             Form1.DefInstance.imgELT.Left = x
             Form1.DefInstance.imgELT.Top = y
             Form1.DefInstance.imgELT.Visible = True
