@@ -483,7 +483,7 @@ Module Module1
         Dim r As String
         Dim DF_ELT, alpha_error, VOR_dist, DF_ELT_dist As Single
         Dim dBear, ELT_A_dist As Single
-        Dim stake_dist, rating As Single
+        Dim extra_dist, rating As Single
         Dim APbrg As Single
         Dim iQuadrant As Short
 
@@ -521,13 +521,13 @@ Module Module1
         End If
         r = r & vbCrLf
         ' Distance flown beyond the range at which the signal was first heard.
-        stake_dist = ACdist - DFsig_togo
-        If stake_dist < 20 Then r = r & vbCrLf & "That was a quick one!"
-        If stake_dist >= 20 And stake_dist < 40 Then r = r & vbCrLf & "You did'nt go very far that time!"
-        If stake_dist >= 40 And stake_dist < 80 Then r = r & vbCrLf & "You're getting pretty good at this!"
-        If stake_dist >= 80 And stake_dist < 120 Then r = r & vbCrLf & "You'll have to try a lot harder next time!"
-        If stake_dist >= 120 And stake_dist < 150 Then r = r & vbCrLf & "You've been over almost every inch of that map!"
-        If stake_dist >= 150 Then r = r & vbCrLf & "With all this searching are you sure you still have any gas?!"
+        extra_dist = ACdist - DFsig_togo
+        If extra_dist < 20 Then r = r & vbCrLf & "That was a quick one!"
+        If extra_dist >= 20 And extra_dist < 40 Then r = r & vbCrLf & "You did'nt go very far that time!"
+        If extra_dist >= 40 And extra_dist < 80 Then r = r & vbCrLf & "You're getting pretty good at this!"
+        If extra_dist >= 80 And extra_dist < 120 Then r = r & vbCrLf & "You'll have to try a lot harder next time!"
+        If extra_dist >= 120 And extra_dist < 150 Then r = r & vbCrLf & "You've been over almost every inch of that map!"
+        If extra_dist >= 150 Then r = r & vbCrLf & "With all this searching are you sure you still have any gas?!"
         r = r & vbCrLf
         If DF_ELT_dist <= 0.8 Then r = r & vbCrLf & "You should be able to see this one out the window."
         If DF_ELT_dist > 0.8 And DF_ELT_dist <= 1.5 Then r = r & vbCrLf & "A little more work and you'll trip over it."
